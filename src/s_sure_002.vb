@@ -1,0 +1,3 @@
+'Sure : s_sure_002
+Public Class s_sure_002
+End Class

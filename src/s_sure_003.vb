@@ -1,0 +1,3 @@
+'Sure : s_sure_003
+Public Class s_sure_003
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_004
+Public Class s_sure_004
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_005
+Public Class s_sure_005
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_006
+Public Class s_sure_006
+End Class

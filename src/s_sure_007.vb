@@ -1,0 +1,3 @@
+'Sure : s_sure_007
+Public Class s_sure_007
+End Class

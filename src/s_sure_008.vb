@@ -1,0 +1,3 @@
+'Sure : s_sure_008
+Public Class s_sure_008
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_009
+Public Class s_sure_009
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_011
+Public Class s_sure_011
+End Class

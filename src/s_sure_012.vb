@@ -1,0 +1,3 @@
+'Sure : s_sure_012
+Public Class s_sure_012
+End Class

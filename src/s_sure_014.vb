@@ -1,0 +1,3 @@
+'Sure : s_sure_014
+Public Class s_sure_014
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_015
+Public Class s_sure_015
+End Class

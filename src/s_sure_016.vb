@@ -1,0 +1,3 @@
+'Sure : s_sure_016
+Public Class s_sure_016
+End Class

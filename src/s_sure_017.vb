@@ -1,0 +1,3 @@
+'Sure : s_sure_017
+Public Class s_sure_017
+End Class

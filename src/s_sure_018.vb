@@ -1,0 +1,3 @@
+'Sure : s_sure_018
+Public Class s_sure_018
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_019
+Public Class s_sure_019
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_020
+Public Class s_sure_020
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_022
+Public Class s_sure_022
+End Class

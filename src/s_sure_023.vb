@@ -1,0 +1,3 @@
+'Sure : s_sure_023
+Public Class s_sure_023
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_025
+Public Class s_sure_025
+End Class

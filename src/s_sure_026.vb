@@ -1,0 +1,3 @@
+'Sure : s_sure_026
+Public Class s_sure_026
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_027
+Public Class s_sure_027
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_028
+Public Class s_sure_028
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_029
+Public Class s_sure_029
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_031
+Public Class s_sure_031
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_032
+Public Class s_sure_032
+End Class

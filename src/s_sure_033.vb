@@ -1,0 +1,3 @@
+'Sure : s_sure_033
+Public Class s_sure_033
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_034
+Public Class s_sure_034
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_036
+Public Class s_sure_036
+End Class

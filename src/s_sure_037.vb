@@ -1,0 +1,3 @@
+'Sure : s_sure_037
+Public Class s_sure_037
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_040
+Public Class s_sure_040
+End Class

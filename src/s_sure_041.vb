@@ -1,0 +1,3 @@
+'Sure : s_sure_041
+Public Class s_sure_041
+End Class

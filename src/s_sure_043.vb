@@ -1,0 +1,3 @@
+'Sure : s_sure_043
+Public Class s_sure_043
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_044
+Public Class s_sure_044
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_045
+Public Class s_sure_045
+End Class

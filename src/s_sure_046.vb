@@ -1,0 +1,3 @@
+'Sure : s_sure_046
+Public Class s_sure_046
+End Class

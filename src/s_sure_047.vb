@@ -1,0 +1,3 @@
+'Sure : s_sure_047
+Public Class s_sure_047
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_049
+Public Class s_sure_049
+End Class

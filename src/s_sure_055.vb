@@ -1,0 +1,3 @@
+'Sure : s_sure_055
+Public Class s_sure_055
+End Class

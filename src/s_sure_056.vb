@@ -1,0 +1,3 @@
+'Sure : s_sure_056
+Public Class s_sure_056
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_057
+Public Class s_sure_057
+End Class

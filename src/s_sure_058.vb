@@ -1,0 +1,3 @@
+'Sure : s_sure_058
+Public Class s_sure_058
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_059
+Public Class s_sure_059
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_060
+Public Class s_sure_060
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_061
+Public Class s_sure_061
+End Class

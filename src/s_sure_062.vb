@@ -1,0 +1,3 @@
+'Sure : s_sure_062
+Public Class s_sure_062
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_064
+Public Class s_sure_064
+End Class

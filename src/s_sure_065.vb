@@ -1,0 +1,3 @@
+'Sure : s_sure_065
+Public Class s_sure_065
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_066
+Public Class s_sure_066
+End Class

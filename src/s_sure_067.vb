@@ -1,0 +1,3 @@
+'Sure : s_sure_067
+Public Class s_sure_067
+End Class

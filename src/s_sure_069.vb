@@ -1,0 +1,3 @@
+'Sure : s_sure_069
+Public Class s_sure_069
+End Class

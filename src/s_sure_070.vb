@@ -1,0 +1,3 @@
+'Sure : s_sure_070
+Public Class s_sure_070
+End Class

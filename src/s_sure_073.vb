@@ -1,0 +1,3 @@
+'Sure : s_sure_073
+Public Class s_sure_073
+End Class

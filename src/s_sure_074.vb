@@ -1,0 +1,3 @@
+'Sure : s_sure_074
+Public Class s_sure_074
+End Class

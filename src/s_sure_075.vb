@@ -1,0 +1,3 @@
+'Sure : s_sure_075
+Public Class s_sure_075
+End Class

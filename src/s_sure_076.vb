@@ -1,0 +1,3 @@
+'Sure : s_sure_076
+Public Class s_sure_076
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_077
+Public Class s_sure_077
+End Class

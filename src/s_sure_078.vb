@@ -1,0 +1,3 @@
+'Sure : s_sure_078
+Public Class s_sure_078
+End Class

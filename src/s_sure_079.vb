@@ -1,0 +1,3 @@
+'Sure : s_sure_079
+Public Class s_sure_079
+End Class

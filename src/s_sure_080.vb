@@ -1,0 +1,3 @@
+'Sure : s_sure_080
+Public Class s_sure_080
+End Class

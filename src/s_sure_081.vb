@@ -1,0 +1,3 @@
+'Sure : s_sure_081
+Public Class s_sure_081
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_082
+Public Class s_sure_082
+End Class

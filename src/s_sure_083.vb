@@ -1,0 +1,3 @@
+'Sure : s_sure_083
+Public Class s_sure_083
+End Class

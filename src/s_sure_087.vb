@@ -1,0 +1,3 @@
+'Sure : s_sure_087
+Public Class s_sure_087
+End Class

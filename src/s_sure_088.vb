@@ -1,0 +1,3 @@
+'Sure : s_sure_088
+Public Class s_sure_088
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_089
+Public Class s_sure_089
+End Class

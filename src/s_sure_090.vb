@@ -1,0 +1,3 @@
+'Sure : s_sure_090
+Public Class s_sure_090
+End Class

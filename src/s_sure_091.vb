@@ -1,0 +1,3 @@
+'Sure : s_sure_091
+Public Class s_sure_091
+End Class

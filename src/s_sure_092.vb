@@ -1,0 +1,3 @@
+'Sure : s_sure_092
+Public Class s_sure_092
+End Class

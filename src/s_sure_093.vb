@@ -1,0 +1,3 @@
+'Sure : s_sure_093
+Public Class s_sure_093
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_095
+Public Class s_sure_095
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_096
+Public Class s_sure_096
+End Class

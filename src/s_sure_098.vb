@@ -1,0 +1,3 @@
+'Sure : s_sure_098
+Public Class s_sure_098
+End Class

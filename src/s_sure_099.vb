@@ -1,0 +1,3 @@
+'Sure : s_sure_099
+Public Class s_sure_099
+End Class

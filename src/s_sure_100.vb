@@ -1,0 +1,3 @@
+'Sure : s_sure_100
+Public Class s_sure_100
+End Class

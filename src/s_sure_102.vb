@@ -1,0 +1,3 @@
+'Sure : s_sure_102
+Public Class s_sure_102
+End Class

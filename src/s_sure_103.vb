@@ -1,0 +1,3 @@
+'Sure : s_sure_103
+Public Class s_sure_103
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_105
+Public Class s_sure_105
+End Class

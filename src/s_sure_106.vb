@@ -1,0 +1,3 @@
+'Sure : s_sure_106
+Public Class s_sure_106
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_107
+Public Class s_sure_107
+End Class

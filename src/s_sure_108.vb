@@ -1,0 +1,3 @@
+'Sure : s_sure_108
+Public Class s_sure_108
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_109
+Public Class s_sure_109
+End Class

@@ -1,0 +1,3 @@
+'Sure : s_sure_110
+Public Class s_sure_110
+End Class

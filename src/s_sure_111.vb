@@ -1,0 +1,3 @@
+'Sure : s_sure_111
+Public Class s_sure_111
+End Class

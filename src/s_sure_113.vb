@@ -1,0 +1,3 @@
+'Sure : s_sure_113
+Public Class s_sure_113
+End Class

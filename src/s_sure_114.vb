@@ -1,0 +1,3 @@
+'Sure : s_sure_114
+Public Class s_sure_114
+End Class
