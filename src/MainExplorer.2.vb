@@ -12,7 +12,7 @@ Partial Public Class MainExplorer
 
 #Region "Functions Related to Form Load"
 
-	Private Sub Explorer1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Explorer1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' The right panel starts collapsed and is opened only through btnMatba.
 		SplitContRight.Panel1Collapsed = True
@@ -124,7 +124,7 @@ Partial Public Class MainExplorer
 
 #Region "Menu Functions"
 
-	Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
 		Me.Close()
 	End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class MainExplorer
 		Me.WebBrowser1.Document.ExecCommand("Unselect", False, 0)
 	End Sub
 
-	Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
 		Me.WebBrowser1.Document.ExecCommand("SelectAll", False, 0)
 	End Sub
 
@@ -322,7 +322,7 @@ Partial Public Class MainExplorer
 		Me.WebBrowser1.Document.ExecCommand("Copy", False, 0)
 	End Sub
 
-	Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
 		Me.WebBrowser1.Document.ExecCommand("Copy", False, 0)
 	End Sub
 
@@ -330,7 +330,7 @@ Partial Public Class MainExplorer
 		Me.WebBrowser1.Print()
 	End Sub
 
-	Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
 		Me.WebBrowser1.Print()
 	End Sub
 

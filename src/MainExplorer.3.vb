@@ -515,7 +515,7 @@ Partial Public Class MainExplorer
 
 #Region " Font ve Görünüm "
 
-    Private Sub MainExplorer_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainExplorer_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         ' Keeps the splitter between 200 and 320 pixels.
         If SplitContALL.SplitterDistance < 200 Then
