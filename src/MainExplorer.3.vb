@@ -91,6 +91,7 @@ Partial Public Class MainExplorer
             ' Tab 1 always reopens in numeric order. The sort buttons only work on this tab and
             ' are cleared on the others.
             Sorting19.Checked = True
+            SortingAZ.Checked = False
             Tab1ToolStrip.Checked = True
             WebBrowser1.DocumentText = RenderOneHelpRow(1)
         Else

@@ -82,6 +82,17 @@ Friend Module Ortam
     End Function
 
     ''' <summary>
+    ''' A new main form shown as the program shows it: its Load makes the settings and, with no code
+    ''' stored, hides the menus and opens the registration dialog, which is cancelled here.
+    ''' </summary>
+    Public Function ShownExplorer() As MainExplorer
+        Dim form As MainExplorer = Explorer()
+        WhenOpen(Of LoginForm1)(Sub(dialog) dialog.Cancel.PerformClick())
+        form.Show()
+        Return form
+    End Function
+
+    ''' <summary>
     ''' Lets the modal dialog of type T that the next step opens be checked and closed: every tenth of
     ''' a second a timer looks for it among the open forms and hands it to the given step.
     ''' </summary>
