@@ -344,10 +344,11 @@ Partial Public Class MainExplorer
 
                 SetLabelsAndDesc(BaslikEkle(sorNumber, verOrder, False) & " " & GetMYStr("strUpdating", Nothing))
 
-                ' The old text comes from the document as loaded, not from the edited string, and
-                ' is matched with its closing tag. After a verse is replaced, older entries for the
-                ' same verse find no match, even when its old text was empty. Walking from the
-                ' newest version down therefore keeps the latest text for each verse.
+                ' The old text comes from the document as loaded, not from the edited string.
+                ' After a verse is replaced, older entries for the same verse find no match.
+                ' Walking from the newest version down therefore keeps the latest text for each
+                ' verse. Both texts end with the closing tag, so an empty old text matches only an
+                ' empty node.
                 MYSearchedAyet = "<" & BirAyetinXMLParametresi(sorNumber, verOrder) & ">" & AyetinTercumesiNedir(tercumelerXML, sorNumber, verOrder) & "</" & BirAyetinXMLParametresi(sorNumber, verOrder) & ">"
                 myTextToWrite = "<" & BirAyetinXMLParametresi(sorNumber, verOrder) & ">" & myAyetcontent & "</" & BirAyetinXMLParametresi(sorNumber, verOrder) & ">"
                 tmpXMLcodes = tmpXMLcodes.Replace(MYSearchedAyet, myTextToWrite)
