@@ -15,8 +15,18 @@ Public NotInheritable Class StandIn
     Public Sub New()
         Directory.CreateDirectory(DataFolder)
         Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stub")
-        server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(stub, "KuranByRGXMLV1Stub.exe") & """ """ & DataFolder & """") With {.UseShellExecute = False})
-        System.Threading.Thread.Sleep(1500)
+        Dim address As New Uri(Global.RG.KelimeKelimeKuranMeali.My.MySettings.Default.KelimeKelimeKuranMeali_KuranByRGXMLV1_KuranByRGXMLV1)
+        server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(stub, "KuranByRGXMLV1Stub.exe") & """ """ & DataFolder & """ " &
+                                                    address.GetLeftPart(UriPartial.Authority) & "/") With {.UseShellExecute = False})
+        For attempt As Integer = 1 To 100
+            Try
+                Using client As New Net.Sockets.TcpClient(address.Host, address.Port)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                System.Threading.Thread.Sleep(100)
+            End Try
+        Next
     End Sub
 
     ''' <summary>

@@ -15,6 +15,7 @@ Public Class StartTests
                                          End Sub)
                  form.Show()
                  Assert.NotNull(dialog)
+                 Assert.Equal("Kayıt ol", form.Lbl_1.Text)
                  Assert.Equal(Commander.GetMYStr("blankDtRSS.xml"), File.ReadAllText(Commander.FileRSS))
                  Assert.False(form.MenuStrip.Visible)
                  Assert.False(form.UstIkonluMenu.Visible)
