@@ -25,7 +25,7 @@ Module Program
                 Answer(context)
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
-                WriteEnvelope(context.Response, 500, "<soap:Fault><faultcode>soap:Server</faultcode><faultstring>" & SecurityElement(ex.Message) & "</faultstring></soap:Fault>")
+                WriteEnvelope(context.Response, 500, "<soap:Fault><faultcode>soap:Server</faultcode><faultstring>" & XmlText(ex.Message) & "</faultstring></soap:Fault>")
             End Try
         Loop
     End Sub
@@ -48,13 +48,13 @@ Module Program
                 result = Load("konular.xml").SelectNodes("/konular/konu").Count.ToString
             Case "KonularXML_v1"
                 Dim konu As XmlNode = Load("konular.xml").SelectNodes("/konular/konu")(CInt(Argument(operation, "konuID")) - 1)
-                result = "<konu xmlns=""""><s_title>" & SecurityElement(konu("s_title").InnerText) & "</s_title><s_desc>" &
-                    SecurityElement(Escape(konu("s_desc").InnerText)) & "</s_desc></konu>"
+                result = "<konu xmlns=""""><s_title>" & XmlText(konu("s_title").InnerText) & "</s_title><s_desc>" &
+                    XmlText(Escape(konu("s_desc").InnerText)) & "</s_desc></konu>"
             Case "TerimlerXML_v1"
                 Dim terimler As XmlNodeList = Load("terimler.xml").SelectNodes("/terimler/terim")
                 result = "<terimler xmlns=""""><KCnt>" & terimler.Count & "</KCnt>"
                 For i As Integer = 1 To terimler.Count
-                    result &= "<key_" & i & ">" & SecurityElement(Escape(terimler(i - 1).InnerXml)) & "</key_" & i & ">"
+                    result &= "<key_" & i & ">" & XmlText(Escape(terimler(i - 1).InnerXml)) & "</key_" & i & ">"
                 Next
                 result &= "</terimler>"
             Case "SonGuncellenmisAyetler_v1"
@@ -77,7 +77,7 @@ Module Program
             Dim no As Integer = CInt(ayet.GetAttribute("no"))
             newest = Math.Max(newest, no)
             If no > after Then
-                versions &= "<ver_" & no & ">" & SecurityElement(ayet.GetAttribute("sure") & "||" & ayet.GetAttribute("ayet") & "||" & Escape(ayet.InnerText)) & "</ver_" & no & ">"
+                versions &= "<ver_" & no & ">" & XmlText(ayet.GetAttribute("sure") & "||" & ayet.GetAttribute("ayet") & "||" & Escape(ayet.InnerText)) & "</ver_" & no & ">"
             End If
         Next
         Return "<ayetler xmlns=""""><ver_id>" & newest & "</ver_id>" & versions & "</ayetler>"
@@ -103,7 +103,7 @@ Module Program
         Return text.Replace("<", "%3c").Replace(">", "%3e")
     End Function
 
-    Private Function SecurityElement(ByVal text As String) As String
+    Private Function XmlText(ByVal text As String) As String
         Return System.Security.SecurityElement.Escape(text)
     End Function
 
