@@ -94,7 +94,9 @@ Partial Public Class MainExplorer
 
 	Private Sub LoadTree()
 
-		' Clearing first keeps nodes from a previous tab from mixing with the new fill.
+		' Clearing first keeps nodes from a previous tab from mixing with the new fill. The choice
+		' is dropped first, so the clear moves no selection onto an old tab's node.
+		TreeView.SelectedNode = Nothing
 		TreeView.Nodes.Clear()
 
 		Dim priTab As Integer

@@ -34,6 +34,18 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub ChangingTabAfterChoosingANodeLoadsTheNewTree()
+        OnUi(Sub()
+                 NewDataFolder()
+                 Dim form As MainExplorer = Explorer()
+                 form.Tab1ToolStrip.PerformClick()
+                 form.TreeView.SelectedNode = form.TreeView.Nodes(2)
+                 form.Tab2ToolStrip.PerformClick()
+                 Assert.Equal({"1. Besmele", "2. Tevhid"}, Texts(form.TreeView.Nodes))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SuraPageShowsTitleBesmeleAndEveryAyet()
         OnUi(Sub()
                  NewDataFolder()
