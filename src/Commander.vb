@@ -1348,12 +1348,12 @@ Module Commander
       If kInSentence <> "" Then .WriteLine("<p class=helmet>{0}</p><p>{1}</p><hr>", GetMYStr("strInSentence"), kInSentence)
       kQuran = m_bReader.SelectSingleNode("/xmlKey/key_" & keyID & "/quran_use").InnerText
       ' Each line of quran_use is one phrase, searched as given without folding, and each result
-      ' is appended in turn.
+      ' is appended in turn. A blank line is no phrase.
       kArray = Split(kQuran, vbCrLf)
       Dim kA As String
       For J = 0 To kArray.Length - 1
         kA = kArray(J).Trim
-        .WriteLine("{0}", SearchQ(kA, False, False))
+        If kA <> "" Then .WriteLine("{0}", SearchQ(kA, False, False))
       Next
       ReturnHTMLCloser(m_Writer)
     End With

@@ -110,6 +110,10 @@ Public Class TreeTests
                  Assert.Contains("<b>Toplam 2 ayet bulundu.</b>", page)
                  Assert.Contains("<b>Toplam 1 ayet bulundu.</b>", page)
                  Assert.Contains("<div><b><i>1/Fâtiha-5</i></b></div>", page)
+                 ' A use that ends with a line break adds no phrase of its own.
+                 File.WriteAllText(Commander.FileKey, File.ReadAllText(Commander.FileKey).Replace("<quran_use>Samed</quran_use>", "<quran_use>Samed" & vbCrLf & "</quran_use>"))
+                 page = Commander.BringMyHTML(3, form.TreeView.Nodes(1).Text)
+                 Assert.Equal(page.IndexOf("<b>Toplam 1 ayet bulundu.</b>"), page.LastIndexOf("<b>Toplam"))
              End Sub)
     End Sub
 
