@@ -181,19 +181,16 @@ Partial Public Class MainExplorer
 
 	Private Sub tsOnceki_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsOnceki.Click
 		' A node with empty text blocks the move, so navigation never steps onto a blank entry.
-		' The text test reads the previous visible node while the move goes to the previous
-		' sibling, and the two differ when the sibling above is expanded.
 		If TreeView.SelectedNode.PrevNode Is Nothing Then Exit Sub
-		If TreeView.SelectedNode.PrevVisibleNode.Text <> "" Then
+		If TreeView.SelectedNode.PrevNode.Text <> "" Then
 			TreeView.SelectedNode = TreeView.SelectedNode.PrevNode
 		End If
 	End Sub
 
 	Private Sub tsSonraki_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsSonraki.Click
-		' Same rule as the previous button, looking forward: the text test is on the next visible
-		' node, but the move goes to the next sibling.
+		' Same rule as the previous button, looking forward to the next sibling.
 		If TreeView.SelectedNode.NextNode Is Nothing Then Exit Sub
-		If TreeView.SelectedNode.NextVisibleNode.Text <> "" Then
+		If TreeView.SelectedNode.NextNode.Text <> "" Then
 			TreeView.SelectedNode = TreeView.SelectedNode.NextNode
 		End If
 
