@@ -378,6 +378,8 @@ Partial Public Class MainExplorer
 
         TabChanger(2)
 
+        DisableObjectForDownloading()
+
         prgStts.Visible = True
         Application.DoEvents()
 
@@ -386,6 +388,8 @@ Partial Public Class MainExplorer
 
         WebBrowser1.DocumentText = RenderOneResxOnHTML("strDownloadFinished")
         prgStts.Visible = False
+
+        EnableObjectAfterDownload()
 
     End Sub
 
@@ -442,6 +446,8 @@ Partial Public Class MainExplorer
 
         TabChanger(3)
 
+        DisableObjectForDownloading()
+
         prgStts.Visible = True
         Application.DoEvents()
 
@@ -450,6 +456,8 @@ Partial Public Class MainExplorer
 
         WebBrowser1.DocumentText = RenderOneResxOnHTML("strDownloadFinished")
         prgStts.Visible = False
+
+        EnableObjectAfterDownload()
 
     End Sub
 
