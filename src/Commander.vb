@@ -156,6 +156,7 @@ Module Commander
       ' output with StreamWriter's default UTF-8, which getWriter reads back with trEnc3.
       Dim objReader As New StreamReader(file, Commander.trEnc2)
       Dim sLine As String = objReader.ReadToEnd
+      objReader.Close()
       ' Each ayet's cell starts with this exact markup. The text before the first match is page
       ' header, so J starts at 1.
       Dim ayet As String() = Split(sLine, "<td width=""570"" bordercolor=""#7E92B8"" style=""border-bottom: 1px solid #5A739C;"" height=""19"" ><font face=""Verdana"" size=""2"">")
@@ -186,7 +187,7 @@ Module Commander
         sc = sb & "," & (ayetNo + 12)
         sd = sc & "," & (ayetNo + 13)
         se = sd & "," & (ayetNo + 14)
-        Dim myVal As String = ConvertHTML2Text(mAyetNo(0).Trim).Replace(vbCr, "").Replace(vbCrLf, "")
+        Dim myVal As String = ConvertHTML2Text(mAyetNo(0).Trim).Replace(vbCr, "").Replace(vbLf, "")
         myVal = myVal.Replace(ayetNo & ".", ayetNo & ".  ")
         If I = 3 Then
           I = 3
@@ -399,6 +400,7 @@ Module Commander
         Dim dtStr1 As String = GetMYStr("center_data")
         objReader = New StreamReader(file, Commander.trEnc3)
         sLine = objReader.ReadToEnd
+        objReader.Close()
         sLines = Split(sLine, vbCrLf)
         Ayet = 0
         OAyet = 1
