@@ -57,15 +57,15 @@ Module Commander
     If myString Is Nothing Then Return ""
     ' The blank line after each heading tag is removed first, so the blank-line rules below do not
     ' add <br><br> right after a heading.
-    myString = myString.Replace("</h2>" & Chr(13) & Chr(10) & Chr(13) & Chr(10), "</h2>")
-    myString = myString.Replace("</h3>" & Chr(13) & Chr(10) & Chr(13) & Chr(10), "</h3>")
-    myString = myString.Replace("</h4>" & Chr(13) & Chr(10) & Chr(13) & Chr(10), "</h4>")
-    myString = myString.Replace("</h5>" & Chr(13) & Chr(10) & Chr(13) & Chr(10), "</h5>")
+    myString = myString.Replace("</h2>" & vbCrLf & vbCrLf, "</h2>")
+    myString = myString.Replace("</h3>" & vbCrLf & vbCrLf, "</h3>")
+    myString = myString.Replace("</h4>" & vbCrLf & vbCrLf, "</h4>")
+    myString = myString.Replace("</h5>" & vbCrLf & vbCrLf, "</h5>")
     ' Longer CRLF runs are replaced before shorter ones. If the two-pair rule ran first, four
     ' CRLFs would become <br><br><br><br> instead of one paragraph gap.
-    myString = myString.Replace(Chr(13) & Chr(10) & Chr(13) & Chr(10) & Chr(13) & Chr(10) & Chr(13) & Chr(10), "<br><br>")
-    myString = myString.Replace(Chr(13) & Chr(10) & Chr(13) & Chr(10) & Chr(13) & Chr(10), "<br><br>")
-    myString = myString.Replace(Chr(13) & Chr(10) & Chr(13) & Chr(10), "<br><br>")
+    myString = myString.Replace(vbCrLf & vbCrLf & vbCrLf & vbCrLf, "<br><br>")
+    myString = myString.Replace(vbCrLf & vbCrLf & vbCrLf, "<br><br>")
+    myString = myString.Replace(vbCrLf & vbCrLf, "<br><br>")
     ' A blank line right after a >>> marker becomes a plain line break again, so the text after a
     ' reference block does not start with an empty gap.
     myString = myString.Replace(">>>" & "<br><br>", ">>>" & vbCrLf)
@@ -543,7 +543,7 @@ Module Commander
     Data = Replace(Data, "´", "'")
     Data = Replace(Data, "‘", "'")
     Data = Replace(Data, "’", "'")
-    Data = Replace(Data, Chr(9), "")
+    Data = Replace(Data, vbTab, "")
     Data = Replace(Data, vbCr, "")
     Data = Replace(Data, vbLf, "")
     ' Each pass halves a run of spaces, rounded up. Three passes collapse runs of up to 8 spaces
@@ -563,11 +563,11 @@ Module Commander
     ' quote.
     jsText = jsText.Replace(Chr(34), String.Concat("\x", Hex(34)))
     jsText = jsText.Replace(Chr(39), String.Concat("\x", Hex(39)))
-    jsText = jsText.Replace(Chr(0), "\0")
+    jsText = jsText.Replace(vbNullChar, "\0")
     ' Every line-break form becomes one CR and then "\n", so CRLF yields a single "\n".
-    jsText = jsText.Replace(Chr(13) & Chr(10), Chr(13))
-    jsText = jsText.Replace(Chr(10), Chr(13))
-    jsText = jsText.Replace(Chr(13), "\n")
+    jsText = jsText.Replace(vbCrLf, vbCr)
+    jsText = jsText.Replace(vbLf, vbCr)
+    jsText = jsText.Replace(vbCr, "\n")
     Return jsText
   End Function
 

@@ -166,8 +166,8 @@ Partial Public Class MainExplorer
 		Dim priText As String = RichTextBox1.Text
 		' RichTextBox text breaks lines with a lone LF, so for "a" LF "b" the first replace does
 		' nothing and the second gives "a" CR LF "b".
-		priText = priText.Replace(Chr(13), Chr(13) & Chr(10))
-		priText = priText.Replace(Chr(10), Chr(13) & Chr(10))
+		priText = priText.Replace(vbCr, vbCrLf)
+		priText = priText.Replace(vbLf, vbCrLf)
 		Me.WebBrowser1.DocumentText = Commander.ChangeMyStringToMyArray(priText, True)
 	End Sub
 

@@ -126,7 +126,7 @@ Partial Public Class MainExplorer
 
     Private Sub SearchBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SearchBox.KeyPress
         ' Enter always runs the local search, the same as btnSearchTR.
-        If e.KeyChar = Chr(13) Then SearchNow(True)
+        If e.KeyChar = ControlChars.Cr Then SearchNow(True)
     End Sub
 
     Private Sub btnSearchTR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchTR.Click
