@@ -100,8 +100,7 @@ Module Commander
 
 
   Public Function GetTasavvufGlobalStr(ByRef sName As String, Optional ByVal defaultValue As String = Nothing) As String
-    Dim myVal As String = GlResources.GetString(sName)
-    Return myVal
+    Return GlResources.GetString(sName)
   End Function
 
 
@@ -579,8 +578,7 @@ Module Commander
 
   Public Function AyetinArabcasi(ByVal sNo As Integer, ByVal aNo As Integer) As String
     ' Arabic text is keyed "sure.ayet", for example "2.255".
-    Dim myVal As String = ArabcaResources.GetString(sNo & "." & aNo)
-    Return myVal
+    Return ArabcaResources.GetString(sNo & "." & aNo)
   End Function
 
 
@@ -593,8 +591,7 @@ Module Commander
   Public Function SureAdiNedir(ByRef sNo As Integer) As String
     ' Valid sure numbers are 1 to 114; others give an empty title.
     If sNo > 0 And sNo < 115 Then
-      Dim myVal As String = GetTasavvufGlobalStr(sNo & ".title")
-      Return myVal
+      Return GetTasavvufGlobalStr(sNo & ".title")
     End If
     Return ""
   End Function
@@ -603,8 +600,7 @@ Module Commander
   Public Function SureNinKacAyetiVar(ByRef sNo As Integer) As Integer
     ' Out-of-range sure numbers give 0, so loops over their ayets run zero times.
     If sNo > 0 And sNo < 115 Then
-      Dim myVal As String = GetTasavvufGlobalStr(sNo & ".ayet_adeti")
-      Return CInt(myVal)
+      Return CInt(GetTasavvufGlobalStr(sNo & ".ayet_adeti"))
     End If
     Return 0
   End Function
@@ -628,8 +624,7 @@ Module Commander
 
   Public Function AyetinLatincesiNedir(ByRef sNo As Integer, ByRef aNo As Integer) As String
     If sNo > 0 And sNo < 115 Then
-      Dim myVal As String = GetTasavvufGlobalStr(sNo & "." & aNo)
-      Return myVal
+      Return GetTasavvufGlobalStr(sNo & "." & aNo)
     End If
     Return ""
   End Function
@@ -770,9 +765,8 @@ Module Commander
     ' Help pages are resources help0 to help(n-1), where n comes from help.cnt. Node index and
     ' page number are the same.
     Dim mHelpCnt As Integer = CInt(GetMYStr("help.cnt"))
-    Dim m_Tree As TreeNode
     For I As Integer = 0 To mHelpCnt - 1
-      m_Tree = myTree.Nodes.Add(GetMYStr("help" & I))
+      myTree.Nodes.Add(GetMYStr("help" & I))
     Next
   End Sub
 
@@ -786,7 +780,6 @@ Module Commander
 
   Public Sub FillTreeViewAsSureler(ByVal myTree As TreeView, Optional ByVal SortByName As Boolean = True)
     Dim m_Tree As TreeNode
-    Dim o_Tree As TreeNode
     Dim kNo1 As Integer
     Dim kNo As Integer
     Dim tNo As Integer
@@ -801,21 +794,21 @@ Module Commander
           If kNo = kNo2 Then
             m_Tree = myTree.Nodes.Add(BaslikEkle(kNo1, 0, True))
             For tNo = 1 To SureNinKacAyetiVar(kNo1)
-              o_Tree = m_Tree.Nodes.Add(BaslikEkle(kNo1, tNo))
+              m_Tree.Nodes.Add(BaslikEkle(kNo1, tNo))
             Next
           End If
         Next
       Next
       ' This node has no "/" and no number; BringMySureOrAyet maps it to help page 0.
-      m_Tree = myTree.Nodes.Add("YARDIM")
+      myTree.Nodes.Add("YARDIM")
     Else
       For kNo = 1 To Commander.MaxSureNo
         m_Tree = myTree.Nodes.Add(BaslikEkle(kNo, 0))
         For tNo = 1 To SureNinKacAyetiVar(kNo)
-          o_Tree = m_Tree.Nodes.Add(BaslikEkle(kNo, tNo))
+          m_Tree.Nodes.Add(BaslikEkle(kNo, tNo))
         Next
       Next
-      m_Tree = myTree.Nodes.Add("YARDIM")
+      myTree.Nodes.Add("YARDIM")
     End If
   End Sub
 
@@ -1030,9 +1023,8 @@ Module Commander
     mReader.Close()
     ' Channels are numbered 1 to RCnt, as channel_1, channel_2 and so on.
     Dim mChannelCnt As Integer = CInt(m_bReader.SelectSingleNode("/xmlRSS/RCnt").InnerText)
-    Dim m_Tree As TreeNode
     For I As Integer = 1 To mChannelCnt
-      m_Tree = myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlRSS/channel_" & I & "/title").InnerText)
+      myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlRSS/channel_" & I & "/title").InnerText)
     Next
   End Sub
 
@@ -1076,10 +1068,10 @@ Module Commander
     m_bReader.XmlResolver = Nothing
     m_bReader.Load(mReader)
     mReader.Close()
-    Dim mActCode As Integer = MInt(m_bReader.SelectSingleNode("/xmlRSS/FrxSS").InnerText)
+    Dim mFontSize As Integer = MInt(m_bReader.SelectSingleNode("/xmlRSS/FrxSS").InnerText)
     ' Values of 6 or less fall back to 8, including 0 from a missing or non-numeric entry.
-    If mActCode > 6 Then
-      Return mActCode
+    If mFontSize > 6 Then
+      Return mFontSize
     Else
       Return 8
     End If
@@ -1092,8 +1084,7 @@ Module Commander
     m_bReader.XmlResolver = Nothing
     m_bReader.Load(mReader)
     mReader.Close()
-    Dim mActCode As Integer = MInt(m_bReader.SelectSingleNode("/xmlRSS/FrxDark").InnerText)
-    Return mActCode
+    Return MInt(m_bReader.SelectSingleNode("/xmlRSS/FrxDark").InnerText)
   End Function
 
 
@@ -1132,10 +1123,8 @@ Module Commander
     ' An existing settings file is never overwritten; the blank template comes from the
     ' blankDtRSS.xml resource.
     If Not System.IO.File.Exists(FileRSS) Then
-      Dim blankDtRSS As String
-      blankDtRSS = GetMYStr("blankDtRSS.xml")
       Dim m_writerS As New StreamWriter(FileRSS)
-      m_writerS.Write(blankDtRSS)
+      m_writerS.Write(GetMYStr("blankDtRSS.xml"))
       m_writerS.Close()
     End If
   End Sub
@@ -1230,9 +1219,8 @@ Module Commander
     mReader.Close()
     ' Topics are numbered 1 to FCnt, as faq_1, faq_2 and so on; RenderFAQ takes the same number.
     Dim mFAQCnt As Integer = CInt(m_bReader.SelectSingleNode("/xmlFaq/FCnt").InnerText)
-    Dim m_Tree As TreeNode
     For I As Integer = 1 To mFAQCnt
-      m_Tree = myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlFaq/faq_" & I & "/s_title").InnerText)
+      myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlFaq/faq_" & I & "/s_title").InnerText)
     Next
   End Sub
 
@@ -1322,9 +1310,8 @@ Module Commander
     mReader.Close()
     ' Keywords are numbered 1 to KCnt, as key_1, key_2 and so on; RenderKEY takes the same number.
     Dim mKEYCnt As Integer = CInt(m_bReader.SelectSingleNode("/xmlKey/KCnt").InnerText)
-    Dim m_Tree As TreeNode
     For I As Integer = 1 To mKEYCnt
-      m_Tree = myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlKey/key_" & I & "/key_name").InnerText)
+      myTree.Nodes.Add(I & ". " & m_bReader.SelectSingleNode("/xmlKey/key_" & I & "/key_name").InnerText)
     Next
   End Sub
 

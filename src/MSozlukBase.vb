@@ -250,24 +250,20 @@ Public Class Sozluk
                 resSozluk = New ResourceManager(GetType(Sozluk))
         End Select
 
-        Dim rowName As String
         ' A negative orderNo, the default, asks for the verse's word count, and getDesc is then
         ' ignored.
         If orderNo < 0 Then
-            rowName = CStr(aNo) & ".cnt"
-            Return resSozluk.GetString(rowName)
+            Return resSozluk.GetString(aNo & ".cnt")
         Else
             ' getDesc only matters when a word number is given, and it selects the meaning instead
             ' of the word.
             If getDesc = True Then
-                rowName = CStr(aNo) & "." & CStr(orderNo) & ".desc"
-                Return resSozluk.GetString(rowName)
+                Return resSozluk.GetString(aNo & "." & orderNo & ".desc")
             End If
 
             ' A key that is absent from the resources makes ResourceManager.GetString return
             ' Nothing, which is what the caller gets back.
-            rowName = CStr(aNo) & "." & CStr(orderNo)
-            Return resSozluk.GetString(rowName)
+            Return resSozluk.GetString(aNo & "." & orderNo)
         End If
     End Function
 
