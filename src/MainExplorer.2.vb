@@ -12,7 +12,7 @@ Partial Public Class MainExplorer
 
 #Region "Functions Related to Form Load"
 
-	Private Sub Explorer1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub MainExplorer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' The right panel starts collapsed and is opened only through btnMatba.
 		SplitContRight.Panel1Collapsed = True
@@ -80,16 +80,16 @@ Partial Public Class MainExplorer
 	''' The title and status bar show "item - app title", or only the app title when the item is
 	''' empty.
 	''' </summary>
-	Private Sub GetMyText(ByVal priString As String)
-		Dim priTexto As String
+	Private Sub GetMyText(ByVal itemText As String)
+		Dim caption As String
 		Me.Lbl_1.Text = ""
-		If priString <> "" Then
-			priTexto = priString & " - " & GetMYStr("FormMain.text", Nothing)
+		If itemText <> "" Then
+			caption = itemText & " - " & GetMYStr("FormMain.text", Nothing)
 		Else
-			priTexto = GetMYStr("FormMain.text", Nothing)
+			caption = GetMYStr("FormMain.text", Nothing)
 		End If
-		Me.Text = priTexto
-		Me.StatusLabel.Text = priTexto
+		Me.Text = caption
+		Me.StatusLabel.Text = caption
 	End Sub
 
 	Private Sub LoadTree()
@@ -99,22 +99,22 @@ Partial Public Class MainExplorer
 		TreeView.SelectedNode = Nothing
 		TreeView.Nodes.Clear()
 
-		Dim priTab As Integer
-		Dim priSortAZ As Boolean = Me.SortingAZ.Checked
+		Dim tabNo As Integer
+		Dim sortAZ As Boolean = Me.SortingAZ.Checked
 
-		' The last checked tab wins. With none checked, priTab stays 0 and the help tree is
+		' The last checked tab wins. With none checked, tabNo stays 0 and the help tree is
 		' loaded.
-		If Me.Tab1ToolStrip.Checked = True Then priTab = 1
-		If Me.Tab2ToolStrip.Checked = True Then priTab = 2
-		If Me.Tab3ToolStrip.Checked = True Then priTab = 3
-		If Me.Tab4ToolStrip.Checked = True Then priTab = 4
+		If Me.Tab1ToolStrip.Checked = True Then tabNo = 1
+		If Me.Tab2ToolStrip.Checked = True Then tabNo = 2
+		If Me.Tab3ToolStrip.Checked = True Then tabNo = 3
+		If Me.Tab4ToolStrip.Checked = True Then tabNo = 4
 
-		If priTab = 1 Then
+		If tabNo = 1 Then
 			' The A-Z sort choice applies only to the chapter tree.
-			FillTreeViewAsSureler(TreeView, priSortAZ)
-		ElseIf priTab = 2 Then
+			FillTreeViewAsSureler(TreeView, sortAZ)
+		ElseIf tabNo = 2 Then
 			FillTreeViewAsKonular(TreeView)
-		ElseIf priTab = 3 Then
+		ElseIf tabNo = 3 Then
 			FillTreeViewAsKeywords(TreeView)
 		Else
 			FillTreeViewAsHelp(TreeView)
@@ -163,20 +163,20 @@ Partial Public Class MainExplorer
 	End Sub
 
 	Private Sub toolBtnBaski_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolBtnBaski.Click
-		Dim priText As String = RichTextBox1.Text
+		Dim pageText As String = RichTextBox1.Text
 		' RichTextBox text breaks lines with a lone LF, so for "a" LF "b" the first replace does
 		' nothing and the second gives "a" CR LF "b".
-		priText = priText.Replace(vbCr, vbCrLf)
-		priText = priText.Replace(vbLf, vbCrLf)
-		Me.WebBrowser1.DocumentText = Commander.ChangeMyStringToMyArray(priText, True)
+		pageText = pageText.Replace(vbCr, vbCrLf)
+		pageText = pageText.Replace(vbLf, vbCrLf)
+		Me.WebBrowser1.DocumentText = Commander.ChangeMyStringToMyArray(pageText, True)
 	End Sub
 
 	Private Sub btnMatba_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMatba.Click
 		' The button ends up checked when the panel has just been opened, i.e. it takes the old
 		' collapsed state.
-		Dim xBl As Boolean = SplitContRight.Panel1Collapsed
-		SplitContRight.Panel1Collapsed = Not xBl
-		btnMatba.Checked = xBl
+		Dim wasCollapsed As Boolean = SplitContRight.Panel1Collapsed
+		SplitContRight.Panel1Collapsed = Not wasCollapsed
+		btnMatba.Checked = wasCollapsed
 	End Sub
 
 	Private Sub tsOnceki_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsOnceki.Click
@@ -198,26 +198,26 @@ Partial Public Class MainExplorer
 
 	Private Sub TreeView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView.AfterSelect
 
-		Dim priTab As Integer
-		Dim priItem As String
+		Dim tabNo As Integer
+		Dim itemText As String
 
 		' Tab four maps to 0 here, unlike LoadTree, so it takes the help branch below. If no tab
-		' is checked, priTab also stays 0, and when several are checked the last one wins.
-		If Me.Tab1ToolStrip.Checked = True Then priTab = 1
-		If Me.Tab2ToolStrip.Checked = True Then priTab = 2
-		If Me.Tab3ToolStrip.Checked = True Then priTab = 3
-		If Me.Tab4ToolStrip.Checked = True Then priTab = 0
+		' is checked, tabNo also stays 0, and when several are checked the last one wins.
+		If Me.Tab1ToolStrip.Checked = True Then tabNo = 1
+		If Me.Tab2ToolStrip.Checked = True Then tabNo = 2
+		If Me.Tab3ToolStrip.Checked = True Then tabNo = 3
+		If Me.Tab4ToolStrip.Checked = True Then tabNo = 0
 
-		priItem = TreeView.SelectedNode.Text
-		GetMyText(priItem)
+		itemText = TreeView.SelectedNode.Text
+		GetMyText(itemText)
 
-		If priTab > 0 Then
-			WebBrowser1.DocumentText = Commander.BringMyHTML(priTab, priItem)
+		If tabNo > 0 Then
+			WebBrowser1.DocumentText = Commander.BringMyHTML(tabNo, itemText)
 		Else
 			' Help pages are looked up by node position, while the other tabs look up by node
 			' text.
-			Dim priInd As Integer = TreeView.SelectedNode.Index
-			WebBrowser1.DocumentText = Commander.RenderOneHelpRow(priInd)
+			Dim nodeIndex As Integer = TreeView.SelectedNode.Index
+			WebBrowser1.DocumentText = Commander.RenderOneHelpRow(nodeIndex)
 		End If
 
 		' These enable rules mirror the tests in tsOnceki_Click and tsSonraki_Click, so a button
@@ -263,8 +263,8 @@ Partial Public Class MainExplorer
 	End Sub
 
 	Private Sub MnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbout.Click
-		Dim priFrm As New AboutBox1
-		priFrm.ShowDialog()
+		Dim aboutBox As New AboutBox1
+		aboutBox.ShowDialog()
 	End Sub
 
 	Private Sub MnuKelimeKelimeKuranMealiWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuKelimeKelimeKuranMealiWeb.Click

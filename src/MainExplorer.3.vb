@@ -25,10 +25,10 @@ Partial Public Class MainExplorer
     ''' The two sort buttons are kept mutually exclusive, and their state is set before LoadTree
     ''' runs.
     ''' </summary>
-    Private Sub SetSortingOrder(ByVal shortByName As Boolean)
+    Private Sub SetSortingOrder(ByVal sortByName As Boolean)
 
-        SortingAZ.Checked = shortByName
-        Sorting19.Checked = Not shortByName
+        SortingAZ.Checked = sortByName
+        Sorting19.Checked = Not sortByName
         LoadTree()
 
     End Sub
@@ -154,8 +154,7 @@ Partial Public Class MainExplorer
             If Microsoft.VisualBasic.Left(searchWhat, 1) = ";" Then
                 WebBrowser1.DocumentText = RetunMyArray(searchWhat, True, "-")
             Else
-                Dim rawHTMLString As String = SearchQ(searchWhat, OnlyLocale, True)
-                WebBrowser1.DocumentText = rawHTMLString
+                WebBrowser1.DocumentText = SearchQ(searchWhat, OnlyLocale, True)
             End If
         End If
 
@@ -218,7 +217,7 @@ Partial Public Class MainExplorer
         UpdateALL()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadAllButton.Click
+    Private Sub DownloadAllButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadAllButton.Click
         UpdateALL()
     End Sub
 
