@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 Imports RG.KelimeKelimeKuranMeali
 
 ''' <summary>
-''' The rules the reading jobs rest on: text to page, references, node texts, search folding, the
+''' The rules that reading rests on: text to page, references, node texts, search folding, the
 ''' settings file and the word table.
 ''' </summary>
 Public Class RuleTests

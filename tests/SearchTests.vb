@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports RG.KelimeKelimeKuranMeali
 
 ''' <summary>
-''' Search from the box (job 9): the caption shows what ran; the page is what SearchQ and
+''' Search from the box: the caption shows what ran; the page is what SearchQ and
 ''' RetunMyArray compute for the same text.
 ''' </summary>
 Public Class SearchTests

@@ -48,7 +48,7 @@ Public NotInheritable Class StandIn
 End Class
 
 ''' <summary>
-''' Registration and the four updates (jobs 2 and 15 to 18), against the running stand-in.
+''' Registration and the four updates, against the running stand-in.
 ''' </summary>
 Public Class ServiceTests
     Implements IClassFixture(Of StandIn)

@@ -1,7 +1,7 @@
 Imports RG.KelimeKelimeKuranMeali
 
 ''' <summary>
-''' The trees of the four tabs and the pages their nodes open (jobs 3 to 8 and 10).
+''' The trees of the four tabs and the pages their nodes open.
 ''' </summary>
 Public Class TreeTests
 

@@ -1,8 +1,7 @@
 Imports RG.KelimeKelimeKuranMeali
 
 ''' <summary>
-''' Font size, day and night, the toggles, print preparation and the page commands (jobs 11 to 14
-''' and 19).
+''' Font size, day and night, the toggles, print preparation and the page commands.
 ''' </summary>
 Public Class ViewTests
 
